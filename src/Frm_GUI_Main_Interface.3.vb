@@ -1,0 +1,217 @@
+Partial Public Class Frm_GUI_Main_Interface
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The values match the SelectedIndex of the format comboboxes, so reordering the combobox
+    ''' items changes how typed data is parsed.
+    ''' </summary>
+    Private Enum Combobox_SPI_GENERAL_COMM_ADDR_FORMAT_Type As Byte
+        Dec = 0
+        Bin = 1
+        Hex = 2
+    End Enum
+
+
+
+    Private Sub Btn_SPI_GENERAL_COMM_WRITE_to_ADDR_NUMBER_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SPI_GENERAL_COMM_WRITE_to_ADDR_NUMBER.Click
+        Dim int1 As Integer
+        Dim int2 As Integer
+        Dim int3 As Integer
+        Dim int_res As Integer
+        Dim b01 As Byte
+        '---------------------------------------------------------
+        'Update and check register address value to write
+        int1 = CInt(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text)
+        ' CInt on the raw text throws for empty or non-numeric input, so a bad entry stops the
+        ' click before anything is written. Numbers outside the range are clamped instead, e.g. 12
+        ' becomes 8.
+        If (int1 < 0) Then int1 = 0
+        If (int1 > 8) Then int1 = 8
+        ' The clamped address is written back so the box shows the register actually used.
+        Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text = CStr(int1)
+        '------------------------------------
+        'Read register data value to write (check data format)
+        int3 = Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex
+        ' The format combobox index goes straight in as the format code, so its items must keep
+        ' the Dec, Bin, Hex order of the enum above. The And with &HFF keeps the converted value
+        ' within 0..255, so the CByte on the write line cannot overflow.
+        int2 = CInt(CONV_TxtToByte(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST_DATA.Text, Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex) And CByte(&HFF))
+        '-----------------------------------------------------------------------------------------------------------------------------------
+        'Execute write command according to the input parameters
+        b01 = APP__ACTIONS_NCV705x4.NCV705x4_WRITE_REG(CByte(int1), CByte(int2), 0, 0, int_res)
+        '-----------------------------------------------------------------------------------------------------------------------------------
+        'Check if results must be dump in the relative operator text boxes according to the communication status
+        If (CheckBox_SPI_BUS_ECHO_OPTION.Checked = True) Then
+            ' The write echo shows the hex value as 2 digits with no prefix, while the binary
+            ' value stays 16 bits wide.
+            If (b01 = 0) Then
+                Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(int_res) & "  (dec)"
+                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = CHex(int_res, 2) & "  (hex)"
+                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(int_res, 16) & "  (bin)"
+            Else
+                ' The failing status code is shown in all three boxes, so they never hold a stale
+                ' value after an error.
+                Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(b01)
+                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(b01)
+                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(b01)
+            End If
+        End If
+        '-----------------------------------------------------------------------------------------------------------------------------------
+    End Sub
+
+
+    Private Sub Txt_COMM_INTERFACE_BUS_FREQUENCY_TextChanged(sender As System.Object, e As System.EventArgs) Handles Txt_COMM_INTERFACE_BUS_FREQUENCY.TextChanged
+        ' This marks the value as edited but not yet applied. The Set button replaces the color
+        ' once the frequency has been sent.
+        Txt_COMM_INTERFACE_BUS_FREQUENCY.BackColor = GUI__MAIN_OPERATIONS.GUI_Object_Txt_Color__CHANGE
+    End Sub
+
+
+    Private Sub Btn_DEBUG_01_Click(sender As System.Object, e As System.EventArgs) Handles Btn_DEBUG_01.Click
+        GUI__MAIN_OPERATIONS.GUI_DEBUG_Procedure_01()
+    End Sub
+
+    Private Sub Btn_COMM_SPI_FREQUENCY_SET_Click(sender As System.Object, e As System.EventArgs) Handles Btn_COMM_SPI_FREQUENCY_SET.Click
+        Dim int1 As Integer
+        Dim b01 As Byte
+        ' Val reads only the leading number and gives 0 for text it cannot parse. The text written
+        ' back below, such as " 1000 [kHz]", still reads as 1000 on the next click.
+        int1 = CInt(Val(Txt_COMM_INTERFACE_BUS_FREQUENCY.Text))
+        '--------------------------------------------------------------------
+        If (int1 < 100) Then int1 = 100
+        If (int1 > 1000) Then int1 = 1000
+        ' Setting Text raises TextChanged, which turns the box to the CHANGE color. The OK or KO
+        ' color must therefore be set after this line, or it would be overwritten.
+        Txt_COMM_INTERFACE_BUS_FREQUENCY.Text = Str(int1) & " [kHz]"
+        ' CByte throws an OverflowException if the status is outside 0..255. Any nonzero status
+        ' counts as a failure.
+        b01 = CByte(PHY__USB_SPI_Comm_Frequency_Change(int1))
+        If (b01 = 0) Then
+            Txt_COMM_INTERFACE_BUS_FREQUENCY.BackColor = GUI__MAIN_OPERATIONS.GUI_Object_Txt_Color__OK
+        Else
+            Txt_COMM_INTERFACE_BUS_FREQUENCY.BackColor = GUI__MAIN_OPERATIONS.GUI_Object_Txt_Color__KO
+        End If
+    End Sub
+
+    Private Sub Btn_SPI_GENERAL_COMM_READ_from_ADDR_LIST_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SPI_GENERAL_COMM_READ_from_ADDR_LIST.Click
+        Dim int1 As Integer
+        Dim int_res As Integer
+        Dim b01 As Byte
+        '---------------------------------------------------------
+        'Update and check register address value to write
+        int1 = Combobox_SPI_GENERAL_COMM_READ_from_ADDR_LIST.SelectedIndex
+        b01 = APP__ACTIONS_NCV705x4.NCV705x4_READ_REG(CByte(int1), int_res, 0, 0, 0)
+        '-----------------------------------------------------------------------------------------------------------------------------------
+        'Check if results must be dump in the relative operator text boxes according to the communication status
+        If (b01 = 0) Then
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(int_res) & "  (dec)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "0x" & CHex(int_res, 4) & "  (hex)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(int_res, 16) & "  (bin)"
+        Else
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(b01)
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(b01)
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(b01)
+        End If
+        '-----------------------------------------------------------------------------------------------------------------------------------
+    End Sub
+
+    Private Sub Btn_SPI_GENERAL_COMM_READ_from_ADDR_NUMBER_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SPI_GENERAL_COMM_READ_from_ADDR_NUMBER.Click
+        Dim int1 As Integer
+        Dim int_res As Integer
+        Dim b01 As Byte
+        '---------------------------------------------------------
+        'Update and check register address value to write
+        int1 = CInt(Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text)
+        If (int1 < 0) Then int1 = 0
+        ' Out-of-range entries are clamped and shown back, e.g. 25 reads register 18.
+        If (int1 > 18) Then int1 = 18
+        Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text = CStr(int1)
+        '------------------------------------------------------------
+        'Execute write command according to the input parameters
+        b01 = APP__ACTIONS_NCV705x4.NCV705x4_READ_REG(CByte(int1), int_res, 0, 0, 0)
+        '-----------------------------------------------------------------------------------------------------------------------------------
+        'Check if results must be dump in the relative operator text boxes according to the communication status
+        If (b01 = 0) Then
+            ' Reads show the hex value as 4 digits with a "0x" prefix, and the binary value as 16
+            ' bits.
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(int_res) & "  (dec)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "0x" & CHex(int_res, 4) & "  (hex)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(int_res, 16) & "  (bin)"
+        Else
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(b01)
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(b01)
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(b01)
+        End If
+        '-----------------------------------------------------------------------------------------------------------------------------------
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_MSP_POSITION_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_MSP_POSITION.Click
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_READ_MSP_POSITION()
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_UPDATE_IRUN_IHOLD_CURRENT_LEVELS_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_UPDATE_IRUN_IHOLD_CURRENT_LEVELS.Click
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_UPDATE_IRUN_IHOLD_CURRENT_LEVELS()
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_UPDATE_n_ENABLE_MOTOR_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_UPDATE_n_ENABLE_MOTOR.Click
+        ' Passing (True, False) enables the motor. The same routine handles disable with (False,
+        ' False) and sleep with (False, True).
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_UPDATE_MOTION_PARAMETERS(True, False)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_UPDATE_n_DISABLE_MOTOR_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_UPDATE_n_DISABLE_MOTOR.Click
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_UPDATE_MOTION_PARAMETERS(False, False)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_SLEEP_MODE_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_SLEEP_MODE.Click
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_UPDATE_MOTION_PARAMETERS(False, True)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_DIAGNOSTICS_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_DIAGNOSTICS.Click
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_ALL()
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_01_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_01.Click
+        TxtBox__APP_NCV705x4_DIAGNOSTIC_INFO_01.Text = GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_01(0)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_02_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_02.Click
+        TxtBox__APP_NCV705x4_DIAGNOSTIC_INFO_02.Text = GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_02(0)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_03_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_03.Click
+        TxtBox__APP_NCV705x4_DIAGNOSTIC_INFO_03.Text = GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_03(0)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_04_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_DIAGNOSTICS_DIAG_04.Click
+        TxtBox__APP_NCV705x4_DIAGNOSTIC_INFO_04.Text = GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_04(0)
+    End Sub
+
+
+    Private Sub Btn__APP_NCV705x4_READ_BEMF_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_BEMF.Click
+        TxtBox__APP_NCV705x4_BEMF_VALUE.Text = GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_READ_BEMF(0)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_SPEED_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_SPEED.Click
+        TxtBox__APP_NCV705x4_SPEED_VALUE.Text = GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_READ_SPEED_VALUE(0)
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_STEP_LOSS_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_STEP_LOSS.Click
+        ' The step-loss, PWM X and PWM Y results are converted with CStr before display, while the
+        ' BEMF, speed and diagnostic results are assigned to Text directly.
+        TxtBox__APP_NCV705x4_STEP_LOSS_COUNTER.Text = CStr(GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_READ_STEPLOSS_VALUE(0))
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_READ_PWM_X_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_PWM_X.Click
+        TxtBox__APP_NCV705x4_PWM_X.Text = CStr(GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_READ_PWM_X_VALUE(0))
+    End Sub
+    Private Sub Btn__APP_NCV705x4_READ_PWM_Y_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_READ_PWM_Y.Click
+        TxtBox__APP_NCV705x4_PWM_Y.Text = CStr(GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_READ_PWM_Y_VALUE(0))
+    End Sub
+
+    Private Sub Btn__APP_NCV705x4_UPDATE_BEMF_PWM_UV_ALL_Click(sender As System.Object, e As System.EventArgs) Handles Btn__APP_NCV705x4_UPDATE_BEMF_PWM_UV_ALL.Click
+        GUI__MAIN_OPERATIONS.GUI__APPLICATION_WINDOW_NCV705x4_UPDATE_BEMF_PWM_UV_ALL()
+    End Sub
+
+
+End Class
