@@ -4,6 +4,31 @@
 ''' adapter is missing or disconnected, or otherwise the transfer error bits.
 ''' </summary>
 Module APP__ACTIONS_NCV705x4
+
+    Public Const APP_NULL As Byte = 0
+    Public Const APP_ON As Boolean = True
+    Public Const APP_OFF As Boolean = False
+
+    ''' <summary>
+    ''' Register indexes as NCV705x4_WRITE_REG and NCV705x4_READ_REG route them: the REG_IDX of the
+    ''' memory-map fields, and 8 for write register 0x14 (address 4 with the bank bit set).
+    ''' </summary>
+    Public Enum NCV705x4__Register_ADDR As Byte
+        SPI_REG_01__CTRL_DIR_MOT_STALL = 1
+        SPI_REG_03__CTRL_ENHBEMF_EMC_SM = 3
+        SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT = 7
+        SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE = 8
+        SPI_REG_09__STATUS_INTERRUPTS__TYPE = 9
+        SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE = 11
+        SPI_REG_12__STATUS_SPEED = 12
+        SPI_REG_13__STATUS_STEPLOSS = 13
+        SPI_REG_14__STATUS_PWM_X = 14
+        SPI_REG_15__STATUS_PWM_Y = 15
+        SPI_REG_16__STATUS_OPEN_SHORTS_X = 16
+        SPI_REG_17__STATUS_OPEN_SHORTS_Y = 17
+        SPI_REG_20__CTRL_OPEN = 8
+    End Enum
+
 #Region "USB_SPI__Class__Creation"
 
     Public NCV705x4_STALL_THRESHOLD_SETTINGS_Array As Single(,)
