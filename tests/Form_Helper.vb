@@ -1,0 +1,41 @@
+''' <summary>
+''' Joins the tests to the program as it runs: the form's default instance, loaded, and the
+''' message boxes that its handlers open, closed by a timer on the UI thread.
+''' </summary>
+Module Form_Helper
+
+    ''' <summary>
+    ''' A new default instance of the main form, shown so that its Load handler runs.
+    ''' </summary>
+    Public Function Loaded_Form() As Frm_GUI_Main_Interface
+        Global.WindowsApplication1.My.MyProject.Forms.Frm_GUI_Main_Interface = Nothing
+        Dim Frm As Frm_GUI_Main_Interface = Global.WindowsApplication1.My.MyProject.Forms.Frm_GUI_Main_Interface
+        Frm.Show()
+        Return Frm
+    End Function
+
+    ''' <summary>
+    ''' Runs Action while a timer closes each message box it opens; returns their texts.
+    ''' </summary>
+    Public Function Closing_MsgBoxes(ByVal Action As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Closer As New Timer With {.Interval = 50}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If Not TypeOf Box Is Frm_GUI_Main_Interface Then
+                                            Dim Field = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                            Texts.Add(If(Field Is Nothing, Box.Text, CStr(Field.GetValue(Box))))
+                                            Box.Close()
+                                        End If
+                                    Next
+                                End Sub
+        Closer.Start()
+        Try
+            Action()
+        Finally
+            Closer.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+End Module
