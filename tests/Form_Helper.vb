@@ -2,6 +2,8 @@
 ''' Joins the tests to the program as it runs: the form's default instance, loaded, and the
 ''' message boxes that its handlers open, closed by a timer on the UI thread.
 ''' </summary>
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Module Form_Helper
 
     ''' <summary>
@@ -15,7 +17,23 @@ Module Form_Helper
     End Function
 
     ''' <summary>
-    ''' Runs Action while a timer closes each message box it opens; returns their texts.
+    ''' The register file of the stand-in's chip 0.
+    ''' </summary>
+    Public Function Chip() As Byte()
+        Return PHY__USB_SPI_BOARD_Communication.USB_SPI_Interface.DRV_USBtoSPI_Interface.Registers(0)
+    End Function
+
+    ''' <summary>
+    ''' A loaded form whose SPI INTERFACE CONNECT has been clicked.
+    ''' </summary>
+    Public Function Connected_Form() As Frm_GUI_Main_Interface
+        Dim Frm As Frm_GUI_Main_Interface = Loaded_Form()
+        Closing_MsgBoxes(Sub() Frm.Btn_SPI_INTERFACE_CONNECT.PerformClick())
+        Return Frm
+    End Function
+
+    ''' <summary>
+    ''' Runs Action while a timer answers OK to each message box it opens; returns their texts.
     ''' </summary>
     Public Function Closing_MsgBoxes(ByVal Action As Action) As List(Of String)
         Dim Texts As New List(Of String)
@@ -25,7 +43,7 @@ Module Form_Helper
                                         If Not TypeOf Box Is Frm_GUI_Main_Interface Then
                                             Dim Field = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                             Texts.Add(If(Field Is Nothing, Box.Text, CStr(Field.GetValue(Box))))
-                                            Box.Close()
+                                            Box.DialogResult = DialogResult.OK
                                         End If
                                     Next
                                 End Sub
