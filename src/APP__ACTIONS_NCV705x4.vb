@@ -794,7 +794,7 @@ Module APP__ACTIONS_NCV705x4
     Public Function NCV705x4_APP_CMD__DIAGNOSTICS_READ_ALL(Optional ByVal DeviceID As Byte = 0) As Byte
 
         Dim RetVal As Byte
-        Dim ReadErr As Byte = &H0
+        Dim ReadErr As Integer = &H0
         Dim RdValue As Integer
         Dim RdByte As Byte
 
@@ -830,7 +830,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.REG_Val = RdByte
         End If
 
-        Return ReadErr
+        Return Math.Min(ReadErr, &HFF)
 
     End Function
 

@@ -439,7 +439,7 @@ Module GUI__MAIN_OPERATIONS
         Dim NCV705x4_ERR As Byte
 
         ' local collecting err variable
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
+        Dim ERR_VAR_COLLECTING As Integer = APP_NULL
         NCV705x4_ERR = APP_NULL
 
         With Frm_GUI_Main_Interface
@@ -463,9 +463,6 @@ Module GUI__MAIN_OPERATIONS
             ' IHOLD  and IRUN CTRL REG 05 - write Reg
             NCV705x4_ERR = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__WRITE_IHOLD_IRUN(.ComboBox__APP_NCV705x4_IHOLD.SelectedIndex, .ComboBox__APP_NCV705x4_IRUN.SelectedIndex, 0)
 
-            ' ERR_VAR_COLLECTING is a Byte and VB checks integer overflow, so once the running sum
-            ' of error codes passes 255 (for example two calls that each return 255), this
-            ' addition raises OverflowException instead of wrapping.
             ERR_VAR_COLLECTING = ERR_VAR_COLLECTING + NCV705x4_ERR
 
             ' BEMF Gain settings, Interrupt register write and RUN motion
@@ -521,7 +518,7 @@ Module GUI__MAIN_OPERATIONS
 
 
         ' local collecting err variable
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
+        Dim ERR_VAR_COLLECTING As Integer = APP_NULL
 
         Dim NCV705x4_ERR As Byte
 
