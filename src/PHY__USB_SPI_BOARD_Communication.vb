@@ -38,7 +38,7 @@ Module PHY__USB_SPI_BOARD_Communication
 
     Public Function PHY__USB_SPI_BufferSetup_Tx(ByVal DeviceID As Byte, ByVal Frame_16bit As Integer) As Byte
         PHY_Tx_DeviceID = DeviceID
-        PHY_Tx_Frame = Frame_16bit And &HFFFF
+        PHY_Tx_Frame = Module_VB_GEN_FUNCTIONS.CInteger(Frame_16bit)
         Return 0
     End Function
 
