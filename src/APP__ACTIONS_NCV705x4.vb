@@ -42,8 +42,9 @@ Module APP__ACTIONS_NCV705x4
     Public NCV705x4 As APP__DEVICE_NCV705x4__CLASS() = New APP__DEVICE_NCV705x4__CLASS(0 To 0) {}
 
     ''' <summary>
-    ''' Creates the device objects only on the first call, when slot 0 is still empty; later calls
-    ''' only reassign the IDs. DevicesNum 0 is treated as 1. DeviceMaxID is the count minus 1, so 3
+    ''' Creates the device objects on the first call, when slot 0 is still empty, and on a later
+    ''' call for more devices than exist, keeping the existing ones; other calls only reassign the
+    ''' IDs. DevicesNum 0 is treated as 1. DeviceMaxID is the count minus 1, so 3
     ''' devices get IDs 0-2 and DeviceMaxID 2. In daisy mode each device gets its index as the
     ''' daisy-chain ID and 0 as the star ID; in star mode it is the other way round. Always returns
     ''' 0.
@@ -59,10 +60,10 @@ Module APP__ACTIONS_NCV705x4
             DevicesNum = 1
         End If
 
-        If IsNothing(NCV705x4(0)) Then
-            ReDim NCV705x4(0 To DevicesNum - 1)
+        If IsNothing(NCV705x4(0)) Or NCV705x4.Length < DevicesNum Then
+            ReDim Preserve NCV705x4(0 To DevicesNum - 1)
             For index = 0 To DevicesNum - 1 Step 1
-                NCV705x4(index) = New APP__DEVICE_NCV705x4__CLASS()
+                If IsNothing(NCV705x4(index)) Then NCV705x4(index) = New APP__DEVICE_NCV705x4__CLASS()
             Next
         End If
 
@@ -99,7 +100,8 @@ Module APP__ACTIONS_NCV705x4
     ''' and the low 7 bits of register 7 keep the value just read. Returns &amp;HFF when the device
     ''' array or adapter is missing or the driver is disconnected. Otherwise it returns the flags of
     ''' the main write (&amp;H1 Tx setup, &amp;H2 and &amp;H4 the two transfer calls, &amp;H8 Rx
-    ''' read), or the error code of a failed register 7 write.
+    ''' read), the &amp;H10-&amp;H80 flags of a failed first read of register 7, or the error code
+    ''' of a failed register 7 write.
     ''' </summary>
     Public Function NCV705x4_WRITE_REG(ByVal NCV705x4_REG_Addr_Idx As Byte, _
                                        ByVal NCV705x4_REG_Data As Byte, _
@@ -157,6 +159,11 @@ Module APP__ACTIONS_NCV705x4
 
             End If
 
+            ' A failed read of register 7 stops here, before the bank switch could overwrite it.
+            If (SPI_Read_CMD_Byte <> 0) Then
+                Return SPI_Read_CMD_Byte
+            End If
+
             ' Keeps the current low 7 bits of register 7 and adds only bit 7. Example: read &H35,
             ' write back &HB5.
             RDReg_Ans = SPI_DeviceAns And &H7F
@@ -164,7 +171,7 @@ Module APP__ACTIONS_NCV705x4
             RDReg_Ans = RDReg_Ans Or &H80
 
             ' This call uses index 7, which takes the direct path, so the recursion stops here.
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans)
+            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
 
             If (ERR_CODE <> 0) Then
                 Return ERR_CODE
@@ -240,7 +247,7 @@ Module APP__ACTIONS_NCV705x4
 
             ' A failure here is returned in place of the main write flags, even if the main write
             ' went through.
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans)
+            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
 
             If (ERR_CODE <> 0) Then
                 Return ERR_CODE
@@ -256,7 +263,7 @@ Module APP__ACTIONS_NCV705x4
     ''' Reads one register. Indices 0-&amp;HF are read directly; above &amp;HF the read is framed by
     ''' the same register 7 bank switch as the write path. Returns &amp;HFF under the same
     ''' conditions as the write. Otherwise &amp;H1-&amp;H8 flag the main read and &amp;H10-&amp;H80
-    ''' flag the reads of register 7.
+    ''' flag the reads of register 7, or the error code of a failed register 7 write is returned.
     ''' </summary>
     Public Function NCV705x4_READ_REG(ByVal NCV705x4_REG_Addr_Idx As Byte, _
                              ByRef DeviceAns_16bit As Integer, _
@@ -318,8 +325,11 @@ Module APP__ACTIONS_NCV705x4
 
             RDReg_Ans = RDReg_Ans Or &H80
 
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans)
+            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
 
+            If (ERR_CODE <> 0) Then
+                Return ERR_CODE
+            End If
 
         End If
 
@@ -402,7 +412,11 @@ Module APP__ACTIONS_NCV705x4
 
             RDReg_Ans = SPI_DeviceAns And &H7F
 
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans)
+            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
+
+            If (ERR_CODE <> 0) Then
+                Return ERR_CODE
+            End If
 
         End If
 
@@ -719,12 +733,12 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val = _
                     WriteValue
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.NXTP_BitVal = False
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.NXTP_BitVal = NXTP
 
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.DIRP_BitVal = True
 
             If ((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val And _
-                        &H0) <> 0) Then
+                        &H80) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.DIRP_BitVal = False
 
@@ -733,7 +747,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.RHBP_BitVal = True
 
             If ((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val And _
-                        &H0) <> 0) Then
+                        &H40) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.RHBP_BitVal = False
 
@@ -742,7 +756,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.MOTEN_BitVal = True
 
             If ((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val And _
-                        &H0) <> 0) Then
+                        &H10) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.MOTEN_BitVal = False
 
@@ -912,7 +926,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT.REG_Val = _
                 DeviceAns_8bit_Low
 
-            If ((DeviceAns_8bit_Low And &H0) <> 0) Then
+            If ((DeviceAns_8bit_Low And &H40) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT.BemfGainVal = 0.5
 
@@ -943,7 +957,7 @@ Module APP__ACTIONS_NCV705x4
 
         If RetVal = 0 Then
 
-            NCV705x4(0).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_12__STATUS_SPEED.REG_Val = DeviceAns_16bit And &HFF
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_12__STATUS_SPEED.REG_Val = DeviceAns_16bit And &HFF
             DecodedStr = Str(DeviceAns_16bit) & " (dec)"
             DecodedStr = DecodedStr + " = " & Str(20 * DeviceAns_16bit) & " [us]"
 
@@ -963,7 +977,7 @@ Module APP__ACTIONS_NCV705x4
 
         If RetVal = 0 Then
 
-            NCV705x4(0).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_13__STATUS_STEPLOSS.REG_Val = DeviceAns_16bit And &HFF
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_13__STATUS_STEPLOSS.REG_Val = DeviceAns_16bit And &HFF
             DecodedStr = Str(DeviceAns_16bit) & " (dec)"
 
         End If
@@ -988,21 +1002,21 @@ Module APP__ACTIONS_NCV705x4
 
         If RetVal = 0 Then
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.TOP_BOTTOM_REG_X_BitVal = True
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.TOP_BOTTOM_REG_X_BitVal = False
 
-            If ((DeviceAns_16bit And &H0) <> 0) Then
+            If ((DeviceAns_16bit And &H40) <> 0) Then
 
-                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.TOP_BOTTOM_REG_X_BitVal = False
+                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.TOP_BOTTOM_REG_X_BitVal = True
 
                 DecodedStr = DecodedStr + "TOPX "
 
             End If
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.SIGN_X_BitVal = True
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.SIGN_X_BitVal = False
 
-            If ((DeviceAns_16bit And &H0) <> 0) Then
+            If ((DeviceAns_16bit And &H20) <> 0) Then
 
-                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.SIGN_X_BitVal = False
+                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.SIGN_X_BitVal = True
 
                 DecodedStr = DecodedStr + "SIGNX "
 
@@ -1032,21 +1046,21 @@ Module APP__ACTIONS_NCV705x4
 
         If RetVal = 0 Then
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.TOP_BOTTOM_REG_Y_BitVal = True
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.TOP_BOTTOM_REG_Y_BitVal = False
 
-            If ((DeviceAns_16bit And &H0) <> 0) Then
+            If ((DeviceAns_16bit And &H40) <> 0) Then
 
-                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.TOP_BOTTOM_REG_Y_BitVal = False
+                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.TOP_BOTTOM_REG_Y_BitVal = True
 
                 DecodedStr = DecodedStr + "TOPY "
 
             End If
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.SIGN_Y_BitVal = True
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.SIGN_Y_BitVal = False
 
-            If ((DeviceAns_16bit And &H0) <> 0) Then
+            If ((DeviceAns_16bit And &H20) <> 0) Then
 
-                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.SIGN_Y_BitVal = False
+                NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.SIGN_Y_BitVal = True
 
                 DecodedStr = DecodedStr + "SIGNY "
 
@@ -1086,7 +1100,7 @@ Module APP__ACTIONS_NCV705x4
             DeviceAns_16bit_Local = &H0
             DeviceAns_8bit_Low_Local = &H0
 
-            RetVal = NCV705x4_APP_CMD__READ_CTRL_07(DeviceAns_16bit_Local, DeviceAns_8bit_Low_Local)
+            RetVal = NCV705x4_APP_CMD__READ_CTRL_07(DeviceAns_16bit_Local, DeviceAns_8bit_Low_Local, DeviceID)
 
             If RetVal <> 0 Then
 

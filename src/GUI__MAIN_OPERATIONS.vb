@@ -487,9 +487,8 @@ Module GUI__MAIN_OPERATIONS
 
             ERR_VAR_COLLECTING = ERR_VAR_COLLECTING + NCV705x4_ERR
 
-            ' Only NCV705x4_ERR from the open-load write decides this box; failures of the earlier
-            ' writes are added to ERR_VAR_COLLECTING, but that sum is not read in this routine.
-            If (NCV705x4_ERR = APP_NULL) Then
+            ' The errors of all five writes, summed in ERR_VAR_COLLECTING, decide this box.
+            If (ERR_VAR_COLLECTING = APP_NULL) Then
                 ' No Error CMMD
                 .TxtBox__APP_NCV705x4_COMM_ERROR.Text = ""
                 .TxtBox__APP_NCV705x4_COMM_ERROR.BackColor = GUI_Object_Txt_Color__WHITE
@@ -624,6 +623,15 @@ Module GUI__MAIN_OPERATIONS
 
             ERR_VAR_COLLECTING = ERR_VAR_COLLECTING + NCV705x4_ERR
 
+            If (ERR_VAR_COLLECTING = APP_NULL) Then
+                ' No Error CMMD
+                .TxtBox__APP_NCV705x4_COMM_ERROR.Text = ""
+                .TxtBox__APP_NCV705x4_COMM_ERROR.BackColor = GUI_Object_Txt_Color__WHITE
+            Else
+                .TxtBox__APP_NCV705x4_COMM_ERROR.Text = "Last CMD Error"
+                .TxtBox__APP_NCV705x4_COMM_ERROR.BackColor = GUI_Object_Txt_Color__KO
+            End If
+
 
         End With
 
@@ -706,7 +714,7 @@ Module GUI__MAIN_OPERATIONS
         Dim ERR_VAR_LOCAL_REG_value As Byte
         Dim ERR_VAR_LOCAL_REG_num As Integer
 
-        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_01(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, 0)
+        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_01(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, DeviceID)
 
         ' On a failed read the function returns the empty string set above, so callers can treat
         ' "" as "no data".
@@ -731,7 +739,7 @@ Module GUI__MAIN_OPERATIONS
         Dim ERR_VAR_LOCAL_REG_value As Byte
         Dim ERR_VAR_LOCAL_REG_num As Integer
 
-        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_02(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, 0)
+        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_02(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, DeviceID)
 
         If (ERR_VAR_STATUS_STATUS = APP_NULL) Then
 
@@ -753,7 +761,7 @@ Module GUI__MAIN_OPERATIONS
         Dim ERR_VAR_LOCAL_REG_value As Byte
         Dim ERR_VAR_LOCAL_REG_num As Integer
 
-        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_03(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, 0)
+        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_03(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, DeviceID)
 
         If (ERR_VAR_STATUS_STATUS = APP_NULL) Then
 
@@ -774,7 +782,7 @@ Module GUI__MAIN_OPERATIONS
         Dim ERR_VAR_LOCAL_REG_value As Byte
         Dim ERR_VAR_LOCAL_REG_num As Integer
 
-        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_04(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, 0)
+        ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_DIAG_04(ERR_VAR_LOCAL_REG_num, ERR_VAR_LOCAL_REG_value, DeviceID)
 
         If (ERR_VAR_STATUS_STATUS = APP_NULL) Then
 

@@ -41,6 +41,9 @@ Public Class Application_Tab_Tests
         Assert.Equal(&H10, Chip()(1))
         Assert.Equal(&HE, Chip()(&H14))
         Assert.Equal("", Frm.TxtBox__APP_NCV705x4_COMM_ERROR.Text)
+        With NCV705x4(0).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL
+            Assert.Equal({False, False, False, True}, {.DIRP_BitVal, .RHBP_BitVal, .NXTP_BitVal, .MOTEN_BitVal})
+        End With
     End Sub
 
     <Fact>
@@ -75,6 +78,9 @@ Public Class Application_Tab_Tests
         Frm.Btn__APP_NCV705x4_UPDATE_n_DISABLE_MOTOR.PerformClick()
         Assert.Equal(&HF0, Chip()(2))
         Assert.Equal(&HEF, Chip()(1))
+        With NCV705x4(0).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL
+            Assert.Equal({True, True, True, False}, {.DIRP_BitVal, .RHBP_BitVal, .NXTP_BitVal, .MOTEN_BitVal})
+        End With
         Assert.Equal(&HC7, Chip()(3))
         Assert.Equal(&H2F, Chip()(7))
         Assert.Equal(&H5, Chip()(&H14))
@@ -161,7 +167,7 @@ Public Class Application_Tab_Tests
     <Fact>
     Public Sub Status_Reads_Show_Bemf_Speed_Steploss_And_Pwm()
         Dim Frm As Frm_GUI_Main_Interface = Connected_Application_Tab()
-        Chip()(7) = &H40 : Chip()(&HB) = &H2A : Chip()(&HC) = 50 : Chip()(&HD) = 7 : Chip()(&HE) = 15 : Chip()(&HF) = 31
+        Chip()(7) = &H40 : Chip()(&HB) = &H2A : Chip()(&HC) = 50 : Chip()(&HD) = 7 : Chip()(&HE) = &H6F : Chip()(&HF) = 31
         Frm.Btn__APP_NCV705x4_READ_BEMF.PerformClick()
         Frm.Btn__APP_NCV705x4_READ_SPEED.PerformClick()
         Frm.Btn__APP_NCV705x4_READ_STEP_LOSS.PerformClick()
@@ -171,8 +177,28 @@ Public Class Application_Tab_Tests
         Assert.Equal(" 10 (dec)  =  2.41 [V]  / Xcoil  / (-)", Frm.TxtBox__APP_NCV705x4_BEMF_VALUE.Text)
         Assert.Equal(" 50 (dec) =  1000 [us]", Frm.TxtBox__APP_NCV705x4_SPEED_VALUE.Text)
         Assert.Equal(" 7 (dec)", Frm.TxtBox__APP_NCV705x4_STEP_LOSS_COUNTER.Text)
-        Assert.Equal(" 15 (dec)  =  .48 (%)", Frm.TxtBox__APP_NCV705x4_PWM_X.Text)
+        Assert.Equal("TOPX SIGNX  15 (dec)  =  .48 (%)", Frm.TxtBox__APP_NCV705x4_PWM_X.Text)
         Assert.Equal(" 31 (dec)  =  1 (%)", Frm.TxtBox__APP_NCV705x4_PWM_Y.Text)
+        Chip()(7) = 0
+        Frm.Btn__APP_NCV705x4_READ_BEMF.PerformClick()
+        Assert.Equal(" 10 (dec)  =  1.205 [V]  / Xcoil  / (-)", Frm.TxtBox__APP_NCV705x4_BEMF_VALUE.Text)
+    End Sub
+
+    <Fact>
+    Public Sub A_Second_Device_Is_Written_Read_And_Stored_On_Its_Own()
+        Connected_Application_Tab()
+        Assert.Equal(0, NCV705x4_DEVICE_INTERFACE_Create(2))
+        Dim Chip_1 As Byte() = USB_SPI_Interface.DRV_USBtoSPI_Interface.Registers(1)
+        Chip_1(7) = &H35 : Chip_1(&HB) = &HA : Chip_1(&HC) = 50 : Chip_1(&HD) = 7 : Chip_1(&H1E) = &H41 : Chip()(7) = &H40
+        Assert.Equal(0, NCV705x4_WRITE_REG(8, 44, 1))
+        Assert.Equal({44, &H35, &H40}, {Chip_1(&H14), Chip_1(7), Chip()(7)})
+        Assert.Equal("   OPEN X  SHRT_XN_T", GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_03(1))
+        Assert.Equal(" 10 (dec)  =  1.205 [V]  / Xcoil  / (+)", GUI__APPLICATION_WINDOW_NCV705x4_READ_BEMF(1))
+        GUI__APPLICATION_WINDOW_NCV705x4_READ_SPEED_VALUE(1)
+        GUI__APPLICATION_WINDOW_NCV705x4_READ_STEPLOSS_VALUE(1)
+        With NCV705x4(1).NCV705x4_INTERFACE.MEMORY_MAP
+            Assert.Equal({50, 7}, {.SPI_REG_12__STATUS_SPEED.REG_Val, .SPI_REG_13__STATUS_STEPLOSS.REG_Val})
+        End With
     End Sub
 
     <Fact>
@@ -182,8 +208,10 @@ Public Class Application_Tab_Tests
         Frm.Btn__APP_NCV705x4_UPDATE_n_ENABLE_MOTOR.PerformClick()
         Assert.Equal("Last CMD Error", Frm.TxtBox__APP_NCV705x4_COMM_ERROR.Text)
         Assert.Equal(Drawing.Color.Red, Frm.TxtBox__APP_NCV705x4_COMM_ERROR.BackColor)
+        Frm.TxtBox__APP_NCV705x4_COMM_ERROR.Text = ""
         Frm.Btn__APP_NCV705x4_UPDATE_BEMF_PWM_UV_ALL.PerformClick()
         Assert.Equal(" 255", Frm.TxtBox__APP_NCV705x4_STALL_TIMEOUT.Text)
+        Assert.Equal("Last CMD Error", Frm.TxtBox__APP_NCV705x4_COMM_ERROR.Text)
         Frm.Btn__APP_NCV705x4_READ_DIAGNOSTICS.PerformClick()
         Assert.Equal("Read error", Frm.TxtBox__APP_NCV705x4_DIAGNOSTIC_INFO_01.Text)
         Assert.Equal("Read error", Frm.TxtBox__APP_NCV705x4_DIAGNOSTIC_INFO_02.Text)
