@@ -6,12 +6,12 @@ Partial Public Class Frm_GUI_Main_Interface
 
     End Sub
 
-    Private Sub Frm_GUI_Main_Interface_closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub Frm_GUI_Main_Interface_closed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim err As Byte
         Dim retval As MsgBoxResult
         retval = MsgBox("Do you really want to close the application?", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton1, "EXAMPLE DEVICES - NCV705x4 Stepper Motor Driver GUI")
-        ' Only Ok leads to disconnecting the adapter. The frequency button is disabled first so it
-        ' cannot be used during the disconnect.
+        ' Only Ok leads to disconnecting the adapter and closing; Cancel keeps the window open. The
+        ' frequency button is disabled first so it cannot be used during the disconnect.
         If retval = MsgBoxResult.Ok Then
             Btn_COMM_SPI_FREQUENCY_SET.Enabled = False
             err = GUI_SPI_INTERFACE_Disconnect()
@@ -19,6 +19,8 @@ Partial Public Class Frm_GUI_Main_Interface
             If err <> 0 Then
                 MsgBox("USB to SPI Closing error when shutting down GUI", MsgBoxStyle.Information, "EXAMPLE DEVICES - NCV705x4 Stepper Motor Driver GUI")
             End If
+        Else
+            e.Cancel = True
         End If
     End Sub
 

@@ -21,10 +21,10 @@ Partial Public Class Frm_GUI_Main_Interface
         Dim b01 As Byte
         '---------------------------------------------------------
         'Update and check register address value to write
+        ' Empty or non-numeric input stops the click before anything is written. Numbers outside
+        ' the range are clamped instead, e.g. 12 becomes 8.
+        If Not IsNumeric(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text) Then Exit Sub
         int1 = CInt(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text)
-        ' CInt on the raw text throws for empty or non-numeric input, so a bad entry stops the
-        ' click before anything is written. Numbers outside the range are clamped instead, e.g. 12
-        ' becomes 8.
         If (int1 < 0) Then int1 = 0
         If (int1 > 8) Then int1 = 8
         ' The clamped address is written back so the box shows the register actually used.
@@ -121,6 +121,7 @@ Partial Public Class Frm_GUI_Main_Interface
         Dim b01 As Byte
         '---------------------------------------------------------
         'Update and check register address value to write
+        If Not IsNumeric(Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text) Then Exit Sub
         int1 = CInt(Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text)
         If (int1 < 0) Then int1 = 0
         ' Out-of-range entries are clamped and shown back, e.g. 25 reads register 18.

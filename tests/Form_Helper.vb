@@ -33,9 +33,10 @@ Module Form_Helper
     End Function
 
     ''' <summary>
-    ''' Runs Action while a timer answers OK to each message box it opens; returns their texts.
+    ''' Runs Action while a timer answers Answer, OK unless given, to each message box it opens;
+    ''' returns their texts.
     ''' </summary>
-    Public Function Closing_MsgBoxes(ByVal Action As Action) As List(Of String)
+    Public Function Closing_MsgBoxes(ByVal Action As Action, Optional ByVal Answer As DialogResult = DialogResult.OK) As List(Of String)
         Dim Texts As New List(Of String)
         Dim Closer As New Timer With {.Interval = 50}
         AddHandler Closer.Tick, Sub()
@@ -43,7 +44,7 @@ Module Form_Helper
                                         If Not TypeOf Box Is Frm_GUI_Main_Interface Then
                                             Dim Field = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                             Texts.Add(If(Field Is Nothing, Box.Text, CStr(Field.GetValue(Box))))
-                                            Box.DialogResult = DialogResult.OK
+                                            Box.DialogResult = Answer
                                         End If
                                     Next
                                 End Sub

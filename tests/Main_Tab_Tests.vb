@@ -85,6 +85,10 @@ Public Class Main_Tab_Tests
         Frm.Btn_SPI_GENERAL_COMM_WRITE_to_ADDR_NUMBER.PerformClick()
         Assert.Equal("8", Frm.Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text)
         Assert.Equal(11, Chip()(&H14))
+        Frm.Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text = ""
+        Frm.Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST_DATA.Text = "1"
+        Frm.Btn_SPI_GENERAL_COMM_WRITE_to_ADDR_NUMBER.PerformClick()
+        Assert.Equal(11, Chip()(&H14))
     End Sub
 
     <Fact>
@@ -120,6 +124,10 @@ Public Class Main_Tab_Tests
         Frm.Btn_SPI_GENERAL_COMM_READ_from_ADDR_NUMBER.PerformClick()
         Assert.Equal("18", Frm.Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text)
         Assert.Equal("20  (dec)", Frm.Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text)
+        Frm.Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text = "abc"
+        Chip()(&H14) = 21
+        Frm.Btn_SPI_GENERAL_COMM_READ_from_ADDR_NUMBER.PerformClick()
+        Assert.Equal("20  (dec)", Frm.Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text)
     End Sub
 
     <Fact>
@@ -142,6 +150,15 @@ Public Class Main_Tab_Tests
         Dim Texts As List(Of String) = Closing_MsgBoxes(Sub() Frm.Close())
         Assert.Equal("Do you really want to close the application?", Assert.Single(Texts))
         Assert.False(USB_SPI_Interface.DRV_USBtoSPI_Interface.Status.Driver_IsConnected)
+    End Sub
+
+    <Fact>
+    Public Sub Closing_The_Window_After_Cancel_Keeps_It_Open_And_Connected()
+        Dim Frm As Frm_GUI_Main_Interface = Connected_Form()
+        Closing_MsgBoxes(Sub() Frm.Close(), DialogResult.Cancel)
+        Assert.False(Frm.IsDisposed)
+        Assert.True(Frm.Visible)
+        Assert.True(USB_SPI_Interface.DRV_USBtoSPI_Interface.Status.Driver_IsConnected)
     End Sub
 
     <Fact>
