@@ -6,7 +6,7 @@ Partial Public Class Frm_GUI_Main_Interface
 
     End Sub
 
-    Private Sub Frm_GUI_Main_Interface_closed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frm_GUI_Main_Interface_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim err As Byte
         Dim retval As MsgBoxResult
         retval = MsgBox("Do you really want to close the application?", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton1, "EXAMPLE DEVICES - NCV705x4 Stepper Motor Driver GUI")
@@ -30,8 +30,8 @@ Partial Public Class Frm_GUI_Main_Interface
         ' below does not break a later click. Text with no number gives 0 and ends up at 100.
         frequency = Val(Txt_COMM_INTERFACE_BUS_FREQUENCY.Text)
         ' Bus speed is clamped to 100..1000 kHz: "50" becomes 100 and "2500" becomes 1000.
-        If frequency < 100 Then frequency = 100
-        If frequency > 1000 Then frequency = 1000
+        If frequency < comm_interface_spi_frequency_kHz_Min Then frequency = comm_interface_spi_frequency_kHz_Min
+        If frequency > comm_interface_spi_frequency_kHz_Max Then frequency = comm_interface_spi_frequency_kHz_Max
         Txt_COMM_INTERFACE_BUS_FREQUENCY.Text = Str(frequency) + " [kHz]"
         Call GUI_SPI_INTERFACE_Connect(frequency)
     End Sub
@@ -46,9 +46,8 @@ Partial Public Class Frm_GUI_Main_Interface
         ' The list index is used directly as the register address, so the order of the list items
         ' must match the address numbering.
         ADDR = Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST.SelectedIndex
-        DTX = Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex
         ' Only the low byte is sent. For example, 300 And 255 = 44.
-        DTX = CONV_TxttoByte(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST_DATA.Text, Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex) And 255
+        DTX = CONV_TxtToByte(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST_DATA.Text, Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex) And 255
 
         ' The write always runs. The echo checkbox only controls whether the result is shown.
         err = NCV705x4_WRITE_REG(ADDR, DTX, 0, 0, DRX)
@@ -57,8 +56,8 @@ Partial Public Class Frm_GUI_Main_Interface
             ' show the error code.
             If err = 0 Then
                 Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = DRX & "  (dec)"
-                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = CHex$(DRX, 2) & "  (hex)"
-                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin$(DRX, 16) & "  (bin)"
+                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = CHex(DRX, 2) & "  (hex)"
+                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(DRX, 16) & "  (bin)"
             Else
                 Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(err)
                 Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(err)

@@ -14,46 +14,44 @@ Partial Public Class Frm_GUI_Main_Interface
 
 
     Private Sub Btn_SPI_GENERAL_COMM_WRITE_to_ADDR_NUMBER_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SPI_GENERAL_COMM_WRITE_to_ADDR_NUMBER.Click
-        Dim int1 As Integer
-        Dim int2 As Integer
-        Dim int3 As Integer
-        Dim int_res As Integer
-        Dim b01 As Byte
+        Dim ADDR As Integer
+        Dim DTX As Integer
+        Dim DRX As Integer
+        Dim err As Byte
         '---------------------------------------------------------
         'Update and check register address value to write
         ' Empty or non-numeric input stops the click before anything is written. Numbers outside
         ' the range are clamped instead, e.g. 12 becomes 8.
         If Not IsNumeric(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text) Then Exit Sub
-        int1 = CInt(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text)
-        If (int1 < 0) Then int1 = 0
-        If (int1 > 8) Then int1 = 8
+        ADDR = CInt(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text)
+        If (ADDR < 0) Then ADDR = 0
+        If (ADDR > 8) Then ADDR = 8
         ' The clamped address is written back so the box shows the register actually used.
-        Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text = CStr(int1)
+        Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_NUM.Text = CStr(ADDR)
         '------------------------------------
         'Read register data value to write (check data format)
-        int3 = Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex
         ' The format combobox index goes straight in as the format code, so its items must keep
         ' the Dec, Bin, Hex order of the enum above. The And with &HFF keeps the converted value
-        ' within 0..255, so the CByte on the write line cannot overflow.
-        int2 = CInt(CONV_TxtToByte(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST_DATA.Text, Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex) And CByte(&HFF))
+        ' within 0..255, so the Byte parameter of the write cannot overflow.
+        DTX = CONV_TxtToByte(Txtbox_SPI_GENERAL_COMM_WRITE_to_ADDR_LIST_DATA.Text, Combobox_SPI_GENERAL_COMM_WRITE_to_ADDR_FORMAT.SelectedIndex) And &HFF
         '-----------------------------------------------------------------------------------------------------------------------------------
         'Execute write command according to the input parameters
-        b01 = APP__ACTIONS_NCV705x4.NCV705x4_WRITE_REG(CByte(int1), CByte(int2), 0, 0, int_res)
+        err = APP__ACTIONS_NCV705x4.NCV705x4_WRITE_REG(ADDR, DTX, 0, 0, DRX)
         '-----------------------------------------------------------------------------------------------------------------------------------
         'Check if results must be dump in the relative operator text boxes according to the communication status
         If (CheckBox_SPI_BUS_ECHO_OPTION.Checked = True) Then
             ' The write echo shows the hex value as 2 digits with no prefix, while the binary
             ' value stays 16 bits wide.
-            If (b01 = 0) Then
-                Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(int_res) & "  (dec)"
-                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = CHex(int_res, 2) & "  (hex)"
-                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(int_res, 16) & "  (bin)"
+            If (err = 0) Then
+                Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(DRX) & "  (dec)"
+                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = CHex(DRX, 2) & "  (hex)"
+                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(DRX, 16) & "  (bin)"
             Else
                 ' The failing status code is shown in all three boxes, so they never hold a stale
                 ' value after an error.
-                Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(b01)
-                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(b01)
-                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(b01)
+                Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(err)
+                Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(err)
+                Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(err)
             End If
         End If
         '-----------------------------------------------------------------------------------------------------------------------------------
@@ -72,21 +70,21 @@ Partial Public Class Frm_GUI_Main_Interface
     End Sub
 
     Private Sub Btn_COMM_SPI_FREQUENCY_SET_Click(sender As System.Object, e As System.EventArgs) Handles Btn_COMM_SPI_FREQUENCY_SET.Click
-        Dim int1 As Integer
-        Dim b01 As Byte
+        Dim frequency As Integer
+        Dim err As Byte
         ' Val reads only the leading number and gives 0 for text it cannot parse. The text written
         ' back below, such as " 1000 [kHz]", still reads as 1000 on the next click.
-        int1 = CInt(Val(Txt_COMM_INTERFACE_BUS_FREQUENCY.Text))
+        frequency = Val(Txt_COMM_INTERFACE_BUS_FREQUENCY.Text)
         '--------------------------------------------------------------------
-        If (int1 < 100) Then int1 = 100
-        If (int1 > 1000) Then int1 = 1000
+        If (frequency < GUI__MAIN_OPERATIONS.comm_interface_spi_frequency_kHz_Min) Then frequency = GUI__MAIN_OPERATIONS.comm_interface_spi_frequency_kHz_Min
+        If (frequency > GUI__MAIN_OPERATIONS.comm_interface_spi_frequency_kHz_Max) Then frequency = GUI__MAIN_OPERATIONS.comm_interface_spi_frequency_kHz_Max
         ' Setting Text raises TextChanged, which turns the box to the CHANGE color. The OK or KO
         ' color must therefore be set after this line, or it would be overwritten.
-        Txt_COMM_INTERFACE_BUS_FREQUENCY.Text = Str(int1) & " [kHz]"
-        ' CByte throws an OverflowException if the status is outside 0..255. Any nonzero status
-        ' counts as a failure.
-        b01 = CByte(PHY__USB_SPI_Comm_Frequency_Change(int1))
-        If (b01 = 0) Then
+        Txt_COMM_INTERFACE_BUS_FREQUENCY.Text = Str(frequency) & " [kHz]"
+        ' Taking the status into a Byte throws an OverflowException if it is outside 0..255. Any
+        ' nonzero status counts as a failure.
+        err = PHY__USB_SPI_Comm_Frequency_Change(frequency)
+        If (err = 0) Then
             Txt_COMM_INTERFACE_BUS_FREQUENCY.BackColor = GUI__MAIN_OPERATIONS.GUI_Object_Txt_Color__OK
         Else
             Txt_COMM_INTERFACE_BUS_FREQUENCY.BackColor = GUI__MAIN_OPERATIONS.GUI_Object_Txt_Color__KO
@@ -94,54 +92,54 @@ Partial Public Class Frm_GUI_Main_Interface
     End Sub
 
     Private Sub Btn_SPI_GENERAL_COMM_READ_from_ADDR_LIST_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SPI_GENERAL_COMM_READ_from_ADDR_LIST.Click
-        Dim int1 As Integer
-        Dim int_res As Integer
-        Dim b01 As Byte
+        Dim ADDR As Integer
+        Dim DRX As Integer
+        Dim err As Byte
         '---------------------------------------------------------
-        'Update and check register address value to write
-        int1 = Combobox_SPI_GENERAL_COMM_READ_from_ADDR_LIST.SelectedIndex
-        b01 = APP__ACTIONS_NCV705x4.NCV705x4_READ_REG(CByte(int1), int_res, 0, 0, 0)
+        'Update and check register address value to read
+        ADDR = Combobox_SPI_GENERAL_COMM_READ_from_ADDR_LIST.SelectedIndex
+        err = APP__ACTIONS_NCV705x4.NCV705x4_READ_REG(ADDR, DRX, 0, 0, 0)
         '-----------------------------------------------------------------------------------------------------------------------------------
         'Check if results must be dump in the relative operator text boxes according to the communication status
-        If (b01 = 0) Then
-            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(int_res) & "  (dec)"
-            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "0x" & CHex(int_res, 4) & "  (hex)"
-            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(int_res, 16) & "  (bin)"
+        If (err = 0) Then
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(DRX) & "  (dec)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "0x" & CHex(DRX, 4) & "  (hex)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(DRX, 16) & "  (bin)"
         Else
-            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(b01)
-            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(b01)
-            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(b01)
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(err)
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(err)
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(err)
         End If
         '-----------------------------------------------------------------------------------------------------------------------------------
     End Sub
 
     Private Sub Btn_SPI_GENERAL_COMM_READ_from_ADDR_NUMBER_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SPI_GENERAL_COMM_READ_from_ADDR_NUMBER.Click
-        Dim int1 As Integer
-        Dim int_res As Integer
-        Dim b01 As Byte
+        Dim ADDR As Integer
+        Dim DRX As Integer
+        Dim err As Byte
         '---------------------------------------------------------
-        'Update and check register address value to write
+        'Update and check register address value to read
         If Not IsNumeric(Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text) Then Exit Sub
-        int1 = CInt(Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text)
-        If (int1 < 0) Then int1 = 0
+        ADDR = CInt(Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text)
+        If (ADDR < 0) Then ADDR = 0
         ' Out-of-range entries are clamped and shown back, e.g. 25 reads register 18.
-        If (int1 > 18) Then int1 = 18
-        Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text = CStr(int1)
+        If (ADDR > 18) Then ADDR = 18
+        Txtbox_SPI_GENERAL_COMM_READ_from_ADDR_NUM.Text = CStr(ADDR)
         '------------------------------------------------------------
-        'Execute write command according to the input parameters
-        b01 = APP__ACTIONS_NCV705x4.NCV705x4_READ_REG(CByte(int1), int_res, 0, 0, 0)
+        'Execute read command according to the input parameters
+        err = APP__ACTIONS_NCV705x4.NCV705x4_READ_REG(ADDR, DRX, 0, 0, 0)
         '-----------------------------------------------------------------------------------------------------------------------------------
         'Check if results must be dump in the relative operator text boxes according to the communication status
-        If (b01 = 0) Then
+        If (err = 0) Then
             ' Reads show the hex value as 4 digits with a "0x" prefix, and the binary value as 16
             ' bits.
-            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(int_res) & "  (dec)"
-            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "0x" & CHex(int_res, 4) & "  (hex)"
-            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(int_res, 16) & "  (bin)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = CStr(DRX) & "  (dec)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "0x" & CHex(DRX, 4) & "  (hex)"
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = CBin(DRX, 16) & "  (bin)"
         Else
-            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(b01)
-            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(b01)
-            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(b01)
+            Txtbox_SPI_GENERAL_COMM_READOUT_DEC.Text = "ERR = " & Str(err)
+            Txtbox_SPI_GENERAL_COMM_READOUT_HEX.Text = "ERR = " & Str(err)
+            Txtbox_SPI_GENERAL_COMM_READOUT_BIN.Text = "ERR = " & Str(err)
         End If
         '-----------------------------------------------------------------------------------------------------------------------------------
     End Sub
