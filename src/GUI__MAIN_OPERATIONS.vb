@@ -381,7 +381,6 @@ Module GUI__MAIN_OPERATIONS
     Public Sub GUI__APPLICATION_WINDOW_NCV705x4_READ_MSP_POSITION()
 
         Dim ERR_VAR_3 As Byte
-        Dim loc_transfer_STAT_ST As Byte
 
         ' LOCAL NON_SPI VARS
         Dim loc_MICROSTEP_POSITION As Integer
@@ -643,8 +642,6 @@ Module GUI__MAIN_OPERATIONS
 
         Dim ERR_VAR_STATUS_STATUS As Byte
 
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
-
         ERR_VAR_STATUS_STATUS = APP__ACTIONS_NCV705x4.NCV705x4_APP_CMD__DIAGNOSTICS_READ_ALL(0)
 
         With Frm_GUI_Main_Interface
@@ -707,8 +704,6 @@ Module GUI__MAIN_OPERATIONS
 
         Dim ERR_VAR_STATUS_STATUS As Byte
 
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
-
         GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_01 = ""
 
         Dim ERR_VAR_LOCAL_REG_value As Byte
@@ -732,8 +727,6 @@ Module GUI__MAIN_OPERATIONS
 
         Dim ERR_VAR_STATUS_STATUS As Byte
 
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
-
         GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_02 = ""
 
         Dim ERR_VAR_LOCAL_REG_value As Byte
@@ -754,8 +747,6 @@ Module GUI__MAIN_OPERATIONS
 
         Dim ERR_VAR_STATUS_STATUS As Byte
 
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
-
         GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_03 = ""
 
         Dim ERR_VAR_LOCAL_REG_value As Byte
@@ -775,8 +766,6 @@ Module GUI__MAIN_OPERATIONS
 
         Dim ERR_VAR_STATUS_STATUS As Byte
 
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
-
         GUI__APPLICATION_WINDOW_NCV705x4_DIAGNOSTICS_READ_DIAG_04 = ""
 
         Dim ERR_VAR_LOCAL_REG_value As Byte
@@ -795,8 +784,6 @@ Module GUI__MAIN_OPERATIONS
     Public Function GUI__APPLICATION_WINDOW_NCV705x4_READ_BEMF(Optional ByVal DeviceID As Byte = APP_NULL) As String
 
         Dim ERR_VAR_STATUS_STATUS As Byte
-
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
 
         Dim loc_Register As Integer = APP_NULL
         Dim loc_transfer_STAT_ST As Byte = APP_NULL
@@ -819,8 +806,6 @@ Module GUI__MAIN_OPERATIONS
     Public Function GUI__APPLICATION_WINDOW_NCV705x4_READ_SPEED_VALUE(Optional ByVal DeviceID As Byte = APP_NULL) As String
 
         Dim ERR_VAR_STATUS_STATUS As Byte
-
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
 
         Dim loc_Register As Integer = APP_NULL
         Dim loc_transfer_STAT_ST As Byte = APP_NULL
@@ -847,8 +832,6 @@ Module GUI__MAIN_OPERATIONS
 
         Dim ERR_VAR_STATUS_STATUS As Byte
 
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
-
         Dim loc_Register As Integer = APP_NULL
         Dim loc_transfer_STAT_ST As Byte = APP_NULL
         Dim loc_String_CONVert As String = ""
@@ -873,8 +856,6 @@ Module GUI__MAIN_OPERATIONS
     Public Function GUI__APPLICATION_WINDOW_NCV705x4_READ_PWM_X_VALUE(Optional ByVal DeviceID As Byte = APP_NULL)
 
         Dim ERR_VAR_STATUS_STATUS As Byte
-
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
 
         Dim loc_Register As Integer = APP_NULL
         Dim loc_transfer_STAT_ST As Byte = APP_NULL
@@ -901,8 +882,6 @@ Module GUI__MAIN_OPERATIONS
     Public Function GUI__APPLICATION_WINDOW_NCV705x4_READ_PWM_Y_VALUE(Optional ByVal DeviceID As Byte = APP_NULL)
 
         Dim ERR_VAR_STATUS_STATUS As Byte
-
-        Dim ERR_VAR_COLLECTING As Byte = APP_NULL
 
         Dim loc_Register As Integer = APP_NULL
         Dim loc_transfer_STAT_ST As Byte = APP_NULL
