@@ -17,8 +17,8 @@ Module APP__ACTIONS_NCV705x4
         SPI_REG_01__CTRL_DIR_MOT_STALL = 1
         SPI_REG_03__CTRL_ENHBEMF_EMC_SM = 3
         SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT = 7
-        SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE = 8
-        SPI_REG_09__STATUS_INTERRUPTS__TYPE = 9
+        SPI_REG_08__STATUS_GENERAL_ERRORS = 8
+        SPI_REG_09__STATUS_INTERRUPTS = 9
         SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE = 11
         SPI_REG_12__STATUS_SPEED = 12
         SPI_REG_13__STATUS_STEPLOSS = 13
@@ -828,20 +828,20 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_16__STATUS_OPEN_SHORTS_X.REG_Val = RdByte
         End If
 
-        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS__TYPE, RdValue, DeviceID, 0, RdByte)
+        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS, RdValue, DeviceID, 0, RdByte)
 
         ReadErr = ReadErr + RetVal
 
         If RetVal = 0 Then
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_09__STATUS_INTERRUPTS__TYPE.REG_Val = RdByte
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_09__STATUS_INTERRUPTS.REG_Val = RdByte
         End If
 
-        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE, RdValue, DeviceID, 0, RdByte)
+        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS, RdValue, DeviceID, 0, RdByte)
 
         ReadErr = ReadErr + RetVal
 
         If RetVal = 0 Then
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.REG_Val = RdByte
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_08__STATUS_GENERAL_ERRORS.REG_Val = RdByte
         End If
 
         Return Math.Min(ReadErr, &HFF)
@@ -856,10 +856,10 @@ Module APP__ACTIONS_NCV705x4
 
         Dim RetVal As Byte
 
-        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE, DeviceAns_16bit, DeviceID, 0, DeviceAns_8bit_Low)
+        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS, DeviceAns_16bit, DeviceID, 0, DeviceAns_8bit_Low)
 
         If RetVal = 0 Then
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.REG_Val = DeviceAns_8bit_Low
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_08__STATUS_GENERAL_ERRORS.REG_Val = DeviceAns_8bit_Low
         End If
 
         Return RetVal
@@ -870,10 +870,10 @@ Module APP__ACTIONS_NCV705x4
 
         Dim RetVal As Byte
 
-        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS__TYPE, DeviceAns_16bit, DeviceID, 0, DeviceAns_8bit_Low)
+        RetVal = NCV705x4_READ_REG(NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS, DeviceAns_16bit, DeviceID, 0, DeviceAns_8bit_Low)
 
         If RetVal = 0 Then
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_09__STATUS_INTERRUPTS__TYPE.REG_Val = DeviceAns_8bit_Low
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_09__STATUS_INTERRUPTS.REG_Val = DeviceAns_8bit_Low
         End If
 
         Return RetVal
@@ -1269,7 +1269,7 @@ Module APP__ACTIONS_NCV705x4
                     RetVal = RetVal + "  SHRT_XN_T"
                 End If
 
-            Case NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS__TYPE
+            Case NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS
 
                 If ((REGVal And &H80) <> 0) Then
                     RetVal = RetVal + "  PAR_0x09"
@@ -1296,7 +1296,7 @@ Module APP__ACTIONS_NCV705x4
                     RetVal = RetVal + "  UV3M"
                 End If
 
-            Case NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE
+            Case NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS
 
                 If ((REGVal And &H80) <> 0) Then
                     RetVal = RetVal + "  PAR_0x08"
