@@ -138,7 +138,7 @@ Module APP__ACTIONS_NCV705x4
             'EM CASO DE WRONG REG READ, ENVIA O REGISTO &H7 para que haja alguma resposta do device. 
             'notar que neste caso ha entao duas transferencias.-
 
-            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(&H7)
+            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT)
 
             If (PHY__USB_SPI_BOARD_Communication.PHY__USB_SPI_BufferSetup_Tx(DeviceID, SPI_Read_Cmd) <> 0) Then
                 SPI_Read_CMD_Byte = SPI_Read_CMD_Byte Or &H10
@@ -168,10 +168,10 @@ Module APP__ACTIONS_NCV705x4
             ' write back &HB5.
             RDReg_Ans = SPI_DeviceAns And &H7F
 
-            RDReg_Ans = RDReg_Ans Or &H80
+            RDReg_Ans = RDReg_Ans Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_AD4_BANKSEL
 
             ' This call uses index 7, which takes the direct path, so the recursion stops here.
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
+            ERR_CODE = NCV705x4_WRITE_REG(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT, RDReg_Ans, DeviceID)
 
             If (ERR_CODE <> 0) Then
                 Return ERR_CODE
@@ -181,7 +181,7 @@ Module APP__ACTIONS_NCV705x4
 
         ' With the bank bit set, index 8 is sent on address 4. Any other index above 7 goes out
         ' unchanged.
-        If (NCV705x4_REG_Addr_Idx = &H8) Then
+        If (NCV705x4_REG_Addr_Idx = NCV705x4__Register_ADDR.SPI_REG_20__CTRL_OPEN) Then
 
             SPI_Write_CMD = NCV705x4(DeviceID).NCV705x4_WRITE_REG_Format_Frame_16bit(&H4, NCV705x4_REG_Data)
 
@@ -219,7 +219,7 @@ Module APP__ACTIONS_NCV705x4
 
             'Mudar DIR
 
-            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(&H7)
+            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT)
 
 
             If (PHY__USB_SPI_BOARD_Communication.PHY__USB_SPI_BufferSetup_Tx(DeviceID, SPI_Read_Cmd) <> 0) Then
@@ -247,7 +247,7 @@ Module APP__ACTIONS_NCV705x4
 
             ' A failure here is returned in place of the main write flags, even if the main write
             ' went through.
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
+            ERR_CODE = NCV705x4_WRITE_REG(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT, RDReg_Ans, DeviceID)
 
             If (ERR_CODE <> 0) Then
                 Return ERR_CODE
@@ -300,7 +300,7 @@ Module APP__ACTIONS_NCV705x4
             'EM CASO DE WRONG REG READ, ENVIA O REGISTO &H7 para que haja alguma resposta do device. 
             'notar que neste caso ha entao duas transferencias.-
 
-            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(&H7)
+            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT)
 
             If (PHY__USB_SPI_BOARD_Communication.PHY__USB_SPI_BufferSetup_Tx(DeviceID, SPI_Read_Cmd) <> 0) Then
                 SPI_Read_CMD_Byte = SPI_Read_CMD_Byte Or &H10
@@ -323,9 +323,9 @@ Module APP__ACTIONS_NCV705x4
 
             RDReg_Ans = SPI_DeviceAns And &H7F
 
-            RDReg_Ans = RDReg_Ans Or &H80
+            RDReg_Ans = RDReg_Ans Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_AD4_BANKSEL
 
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
+            ERR_CODE = NCV705x4_WRITE_REG(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT, RDReg_Ans, DeviceID)
 
             If (ERR_CODE <> 0) Then
                 Return ERR_CODE
@@ -386,7 +386,7 @@ Module APP__ACTIONS_NCV705x4
 
             'Mudar DIR
 
-            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(&H7)
+            SPI_Read_Cmd = NCV705x4(DeviceID).NCV705x4_READ_REG_Format_Frame_16bit(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT)
 
 
             If (PHY__USB_SPI_BOARD_Communication.PHY__USB_SPI_BufferSetup_Tx(DeviceID, SPI_Read_Cmd) <> 0) Then
@@ -412,7 +412,7 @@ Module APP__ACTIONS_NCV705x4
 
             RDReg_Ans = SPI_DeviceAns And &H7F
 
-            ERR_CODE = NCV705x4_WRITE_REG(&H7, RDReg_Ans, DeviceID)
+            ERR_CODE = NCV705x4_WRITE_REG(NCV705x4__Register_ADDR.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT, RDReg_Ans, DeviceID)
 
             If (ERR_CODE <> 0) Then
                 Return ERR_CODE
@@ -439,7 +439,7 @@ Module APP__ACTIONS_NCV705x4
         Dim MSP_Value_Local As Integer
         Dim READ_MSP_CALCULATED_PARITY As Boolean
 
-        RetVal = NCV705x4_READ_REG(10, SPI_DeviceAns, DeviceID)
+        RetVal = NCV705x4_READ_REG(APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_10__STATUS_MICRO_STEP_POSITION__TYPE.REG_IDX, SPI_DeviceAns, DeviceID)
 
         'Para caso de Erro de SPI
 
@@ -494,11 +494,10 @@ Module APP__ACTIONS_NCV705x4
 
         Dim WriteValue As Integer
         Dim RetVal As Byte
-        WriteValue = IrunIdx
 
         WriteValue = (IholdIdx << 4) + IrunIdx
 
-        RetVal = NCV705x4_WRITE_REG(&H2, WriteValue, DeviceID)
+        RetVal = NCV705x4_WRITE_REG(APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_02__CTRL_CURSET__TYPE.REG_IDX, WriteValue, DeviceID)
 
         If RetVal <> 0 Then
             Return RetVal
@@ -516,7 +515,7 @@ Module APP__ACTIONS_NCV705x4
 
         Dim RetVal As Byte
 
-        RetVal = NCV705x4_WRITE_REG(&H5, SpeedThres, DeviceID)
+        RetVal = NCV705x4_WRITE_REG(APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_05__CTRL_SPEED_THRS__TYPE.REG_IDX, SpeedThres, DeviceID)
 
         If RetVal <> 0 Then
             Return RetVal
@@ -536,7 +535,7 @@ Module APP__ACTIONS_NCV705x4
 
         Dim RetVal As Byte
 
-        RetVal = NCV705x4_WRITE_REG(&H4, StallTimeout, DeviceID)
+        RetVal = NCV705x4_WRITE_REG(APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_04__CTRL_STTO__TYPE.REG_IDX, StallTimeout, DeviceID)
 
         If RetVal <> 0 Then
             Return RetVal
@@ -561,7 +560,7 @@ Module APP__ACTIONS_NCV705x4
 
         WriteValue = (UV1Thres << 4) + UV2Thres
 
-        RetVal = NCV705x4_WRITE_REG(&H6, WriteValue, DeviceID)
+        RetVal = NCV705x4_WRITE_REG(APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_06__CTRL_UNDERVOLTAGES__TYPE.REG_IDX, WriteValue, DeviceID)
 
         If RetVal <> 0 Then
             Return RetVal
