@@ -449,14 +449,14 @@ Module APP__ACTIONS_NCV705x4
 
         End If
 
-        If ((SPI_DeviceAns And &H80) = &H80) Then
+        If ((SPI_DeviceAns And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_10__STATUS_MICRO_STEP_POSITION__TYPE.bitmask_PARITY) = APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_10__STATUS_MICRO_STEP_POSITION__TYPE.bitmask_PARITY) Then
 
             ParityBitHigh = True
 
         End If
 
         ' Example: answer &HC5 gives parity bit set and position &H45 (69).
-        MSP_Value_Local = (SPI_DeviceAns And &H7F)
+        MSP_Value_Local = (SPI_DeviceAns And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_10__STATUS_MICRO_STEP_POSITION__TYPE.fldmask_MSP)
 
         ' The value passed in already has bit 7 cleared. The result must equal the received bit 7
         ' for the position to be accepted.
@@ -476,7 +476,7 @@ Module APP__ACTIONS_NCV705x4
         'Nota: Valor do sinal nao esta a ser lido, talvez apenas tenha de ser processado no GUI.
 
         NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_10__STATUS_MICRO_STEP_POSITION.REG_Val = _
-                                                                            SPI_DeviceAns And (&HFF)
+                                                                            SPI_DeviceAns And (APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_10__STATUS_MICRO_STEP_POSITION__TYPE.REG_mask)
 
         NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_10__STATUS_MICRO_STEP_POSITION.MSP_FldVal = _
                                                                             MSP_Value_Local
@@ -591,43 +591,43 @@ Module APP__ACTIONS_NCV705x4
 
         If UV3MInt_En = True Then
 
-            WriteValue = WriteValue Or &H1
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_UV3MIntEN
 
         End If
 
         If UV3Int_En = True Then
 
-            WriteValue = WriteValue Or &H2
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_UV3IntEN
 
         End If
 
         If UV2MInt_En = True Then
 
-            WriteValue = WriteValue Or &H4
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_UV2MIntEN
 
         End If
 
         If UV2Int_En = True Then
 
-            WriteValue = WriteValue Or &H8
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_UV2IntEN
 
         End If
 
         If UV1Int_En = True Then
 
-            WriteValue = WriteValue Or &H10
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_UV1IntEN
 
         End If
 
         If BEMFResInt_En = True Then
 
-            WriteValue = WriteValue Or &H20
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_BEMFResINT
 
         End If
 
         If BEMFGainSetting = True Then
 
-            WriteValue = WriteValue Or &H40
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_BEMFGAIN
 
         End If
 
@@ -660,18 +660,18 @@ Module APP__ACTIONS_NCV705x4
         WriteValue = WriteValue + (EMC_Slope << 4)
 
         If SleepOption = True Then
-            WriteValue = WriteValue Or &H8
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_03__CTRL_ENHBEMF_EMC_SM__TYPE.bitmask_SLP
         End If
 
         If EnhBEMFOption = True Then
 
-            WriteValue = WriteValue Or &H80
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_03__CTRL_ENHBEMF_EMC_SM__TYPE.bitmask_ENHBEMF
 
         End If
 
         If DiagEN = True Then
 
-            WriteValue = WriteValue Or &H40
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_03__CTRL_ENHBEMF_EMC_SM__TYPE.bitmask_DIAGEN
 
         End If
 
@@ -703,25 +703,25 @@ Module APP__ACTIONS_NCV705x4
 
         If DIRPolarity = True Then
 
-            WriteValue = WriteValue Or &H80
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_DIRP
 
         End If
 
         If RHBPolarity = True Then
 
-            WriteValue = WriteValue Or &H40
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_RHBP
 
         End If
 
         If NXTP = True Then
 
-            WriteValue = WriteValue Or &H20
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_NXTP
 
         End If
 
         If MOTEN = True Then
 
-            WriteValue = WriteValue Or &H10
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_MOTEN
 
         End If
 
@@ -737,7 +737,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.DIRP_BitVal = True
 
             If ((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val And _
-                        &H80) = 0) Then
+                        APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_DIRP) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.DIRP_BitVal = False
 
@@ -746,7 +746,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.RHBP_BitVal = True
 
             If ((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val And _
-                        &H40) = 0) Then
+                        APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_RHBP) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.RHBP_BitVal = False
 
@@ -755,7 +755,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.MOTEN_BitVal = True
 
             If ((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.REG_Val And _
-                        &H10) = 0) Then
+                        APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_01__CTRL_DIR_MOT_STALL__TYPE.bitmask_MOTEN) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_01__CTRL_DIR_MOT_STALL.MOTEN_BitVal = False
 
@@ -781,13 +781,13 @@ Module APP__ACTIONS_NCV705x4
 
         If OpenHiz = True Then
 
-            WriteValue = WriteValue Or &H1
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_18__OPEN_COIL_CONFIG__TYPE.bitmask_OpenHiz
 
         End If
 
         If OpenDis = True Then
 
-            WriteValue = WriteValue Or &H2
+            WriteValue = WriteValue Or APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_18__OPEN_COIL_CONFIG__TYPE.bitmask_OpenDis
 
         End If
 
@@ -925,7 +925,7 @@ Module APP__ACTIONS_NCV705x4
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT.REG_Val = _
                 DeviceAns_8bit_Low
 
-            If ((DeviceAns_8bit_Low And &H40) = 0) Then
+            If ((DeviceAns_8bit_Low And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_BEMFGAIN) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT.BemfGainVal = 0.5
 
@@ -956,7 +956,7 @@ Module APP__ACTIONS_NCV705x4
 
         If RetVal = 0 Then
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_12__STATUS_SPEED.REG_Val = DeviceAns_16bit And &HFF
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_12__STATUS_SPEED.REG_Val = DeviceAns_16bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_12__STATUS_SPEED__TYPE.REG_mask
             DecodedStr = Str(DeviceAns_16bit) & " (dec)"
             DecodedStr = DecodedStr + " = " & Str(20 * DeviceAns_16bit) & " [us]"
 
@@ -976,7 +976,7 @@ Module APP__ACTIONS_NCV705x4
 
         If RetVal = 0 Then
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_13__STATUS_STEPLOSS.REG_Val = DeviceAns_16bit And &HFF
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_13__STATUS_STEPLOSS.REG_Val = DeviceAns_16bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_13__STATUS_STEPLOSS__TYPE.REG_mask
             DecodedStr = Str(DeviceAns_16bit) & " (dec)"
 
         End If
@@ -1003,7 +1003,7 @@ Module APP__ACTIONS_NCV705x4
 
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.TOP_BOTTOM_REG_X_BitVal = False
 
-            If ((DeviceAns_16bit And &H40) <> 0) Then
+            If ((DeviceAns_16bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_14__STATUS_PWM_X__TYPE.bitmask_TOP_BOTTOM_REG_X) <> 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.TOP_BOTTOM_REG_X_BitVal = True
 
@@ -1013,7 +1013,7 @@ Module APP__ACTIONS_NCV705x4
 
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.SIGN_X_BitVal = False
 
-            If ((DeviceAns_16bit And &H20) <> 0) Then
+            If ((DeviceAns_16bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_14__STATUS_PWM_X__TYPE.bitmask_SIGN_X) <> 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.SIGN_X_BitVal = True
 
@@ -1021,9 +1021,9 @@ Module APP__ACTIONS_NCV705x4
 
             End If
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.REG_Val = 255 And DeviceAns_16bit
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.REG_Val = APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_14__STATUS_PWM_X__TYPE.REG_mask And DeviceAns_16bit
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.PWM_X_FldVal = 31 And DeviceAns_16bit
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.PWM_X_FldVal = APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_14__STATUS_PWM_X__TYPE.fldmask_PWM_X And DeviceAns_16bit
             DecodedStr = DecodedStr & Str(NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.PWM_X_FldVal) & " (dec) " & " = " & Str(Math.Round((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_14__STATUS_PWM_X.PWM_X_FldVal / 31), 2)) & " (%)"
         End If
 
@@ -1047,7 +1047,7 @@ Module APP__ACTIONS_NCV705x4
 
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.TOP_BOTTOM_REG_Y_BitVal = False
 
-            If ((DeviceAns_16bit And &H40) <> 0) Then
+            If ((DeviceAns_16bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_15__STATUS_PWM_Y__TYPE.bitmask_TOP_BOTTOM_REG_Y) <> 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.TOP_BOTTOM_REG_Y_BitVal = True
 
@@ -1057,7 +1057,7 @@ Module APP__ACTIONS_NCV705x4
 
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.SIGN_Y_BitVal = False
 
-            If ((DeviceAns_16bit And &H20) <> 0) Then
+            If ((DeviceAns_16bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_15__STATUS_PWM_Y__TYPE.bitmask_SIGN_Y) <> 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.SIGN_Y_BitVal = True
 
@@ -1065,9 +1065,9 @@ Module APP__ACTIONS_NCV705x4
 
             End If
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.REG_Val = 255 And DeviceAns_16bit
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.REG_Val = APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_15__STATUS_PWM_Y__TYPE.REG_mask And DeviceAns_16bit
 
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.PWM_Y_FldVal = 31 And DeviceAns_16bit
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.PWM_Y_FldVal = APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_15__STATUS_PWM_Y__TYPE.fldmask_PWM_Y And DeviceAns_16bit
 
             DecodedStr = DecodedStr & Str(NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.PWM_Y_FldVal) & " (dec) " & " = " & Str(Math.Round((NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_15__STATUS_PWM_Y.PWM_Y_FldVal / 31), 2)) & " (%)"
 
@@ -1120,7 +1120,7 @@ Module APP__ACTIONS_NCV705x4
             ' BEMF_FldVal is the low 5 bits; the voltage below is 2.41 × field / (gain × 1.25 ×
             ' 32). Example: field 10 with gain 0.25 gives 24.1 / 10 = 2.41 V; with gain 0.5 it
             ' gives 1.205 V.
-            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE.BEMF_FldVal = DeviceAns_16Bit And &H1F
+            NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE.BEMF_FldVal = DeviceAns_16Bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.fldmask_BEMF
 
             '------------------------------------------------------------------------------------------------------------------
             ' V = Vos + (4 * bemfgain * 1.25 * BEMF_X) / 32  => V*32 = (4 * bemf_gain * 1.25) * BEMF_X - VOS => (4 * bemf_gain * 1.25)  = (V*32 + VOS) / BEMF_X 
@@ -1137,7 +1137,7 @@ Module APP__ACTIONS_NCV705x4
             ' DecodedStr after the voltage.
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE.BEMFCOIL_Y_BitVal = True
 
-            If ((DeviceAns_16Bit And &H40) = 0) Then
+            If ((DeviceAns_16Bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.bitmask_BEMFCOIL_Y) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE.BEMFCOIL_Y_BitVal = False
 
@@ -1145,7 +1145,7 @@ Module APP__ACTIONS_NCV705x4
 
             NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE.BEMFSIGN_NEG_Y_BitVal = True
 
-            If ((DeviceAns_16Bit And &H20) = 0) Then
+            If ((DeviceAns_16Bit And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.bitmask_BEMFSIGN_NEG) = 0) Then
 
                 NCV705x4(DeviceID).NCV705x4_INTERFACE.MEMORY_MAP.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE.BEMFSIGN_NEG_Y_BitVal = False
 
