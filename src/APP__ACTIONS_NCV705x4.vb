@@ -1209,137 +1209,137 @@ Module APP__ACTIONS_NCV705x4
             ' four status registers and in the BEMF register.
             Case NCV705x4__Register_ADDR.SPI_REG_17__STATUS_OPEN_SHORTS_Y
 
-                If ((REGVal And &H80) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_PARITY) <> 0) Then
                     RetVal = RetVal + "  PAR_0x1F"
                 End If
 
-                If ((REGVal And &H40) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_OPEN_Y) <> 0) Then
                     RetVal = RetVal + "  OPEN Y"
                 End If
 
-                If ((REGVal And &H20) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_RHB_PIN) <> 0) Then
                     RetVal = RetVal + "  RHB_pin"
                 End If
 
-                If ((REGVal And &H10) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_DIR_PIN) <> 0) Then
                     RetVal = RetVal + "  DIR_pin"
                 End If
 
-                If ((REGVal And &H8) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_SHORT_YP_BOT) <> 0) Then
                     RetVal = RetVal + "  SHRT_YP_B"
                 End If
 
-                If ((REGVal And &H2) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_SHORT_YP_TOP) <> 0) Then
                     RetVal = RetVal + "  SHRT_YP_T"
                 End If
 
-                If ((REGVal And &H4) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_SHORT_YN_BOT) <> 0) Then
                     RetVal = RetVal + "  SHRT_YN_B"
                 End If
 
-                If ((REGVal And &H1) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_17__STATUS_OPEN_SHORTS_Y__TYPE.bitmask_SHORT_YN_TOP) <> 0) Then
                     RetVal = RetVal + "  SHRT_YN_T"
                 End If
 
             Case NCV705x4__Register_ADDR.SPI_REG_16__STATUS_OPEN_SHORTS_X
 
-                If ((REGVal And &H80) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_PARITY) <> 0) Then
                     RetVal = RetVal + "  PAR_0x1E"
                 End If
-                If ((REGVal And &H40) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_OPEN_X) <> 0) Then
                     RetVal = RetVal + "  OPEN X"
                 End If
-                If ((REGVal And &H20) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_STEP0_PIN) <> 0) Then
                     RetVal = RetVal + "  STEP0_pin"
                 End If
-                If ((REGVal And &H10) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_STEP1_PIN) <> 0) Then
                     RetVal = RetVal + "  STEP1_pin"
                 End If
-                If ((REGVal And &H8) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_SHORT_XP_BOT) <> 0) Then
                     RetVal = RetVal + "  SHRT_XP_B"
                 End If
-                If ((REGVal And &H2) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_SHORT_XP_TOP) <> 0) Then
                     RetVal = RetVal + "  SHRT_XP_T"
                 End If
-                If ((REGVal And &H4) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_SHORT_XN_BOT) <> 0) Then
                     RetVal = RetVal + "  SHRT_XN_B"
                 End If
-                If ((REGVal And &H1) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_16__STATUS_OPEN_SHORTS_X__TYPE.bitmask_SHORT_XN_TOP) <> 0) Then
                     RetVal = RetVal + "  SHRT_XN_T"
                 End If
 
             Case NCV705x4__Register_ADDR.SPI_REG_09__STATUS_INTERRUPTS
 
-                If ((REGVal And &H80) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_PARITY) <> 0) Then
                     RetVal = RetVal + "  PAR_0x09"
                 End If
-                If ((REGVal And &H40) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_ORERR) <> 0) Then
                     RetVal = RetVal + "  ORErr"
                 End If
-                If ((REGVal And &H20) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_BEMFRES) <> 0) Then
                     RetVal = RetVal + "  BEMFRes"
                 End If
-                If ((REGVal And &H10) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_UV1) <> 0) Then
                     RetVal = RetVal + "  UV1"
                 End If
-                If ((REGVal And &H8) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_UV2) <> 0) Then
                     RetVal = RetVal + "  UV2"
                 End If
-                If ((REGVal And &H4) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_UV2M) <> 0) Then
                     RetVal = RetVal + "  UV2M"
                 End If
-                If ((REGVal And &H2) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_UV3) <> 0) Then
                     RetVal = RetVal + "  UV3"
                 End If
-                If ((REGVal And &H1) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_09__STATUS_INTERRUPTS__TYPE.bitmask_UV3M) <> 0) Then
                     RetVal = RetVal + "  UV3M"
                 End If
 
             Case NCV705x4__Register_ADDR.SPI_REG_08__STATUS_GENERAL_ERRORS
 
-                If ((REGVal And &H80) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_PARITY) <> 0) Then
                     RetVal = RetVal + "  PAR_0x08"
                 End If
 
-                If ((REGVal And &H40) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_SPIERR) <> 0) Then
                     RetVal = RetVal + "  SPIErr"
                 End If
 
-                If ((REGVal And &H20) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_SHORT) <> 0) Then
                     RetVal = RetVal + "  SHORT"
                 End If
 
-                If ((REGVal And &H10) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_OPEN) <> 0) Then
                     RetVal = RetVal + "  OPEN"
                 End If
 
-                If ((REGVal And &H8) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_TSD) <> 0) Then
                     RetVal = RetVal + "  TSD"
                 End If
 
-                If ((REGVal And &H4) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_TW) <> 0) Then
                     RetVal = RetVal + "  TW"
                 End If
 
-                If ((REGVal And &H2) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_STALL) <> 0) Then
                     RetVal = RetVal + "  STALL"
                 End If
 
-                If ((REGVal And &H1) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_08__STATUS_GENERAL_ERRORS__TYPE.bitmask_HR) <> 0) Then
                     RetVal = RetVal + "  HR"
                 End If
 
             Case NCV705x4__Register_ADDR.SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE
 
-                If ((REGVal And &H80) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.bitmask_PARITY) <> 0) Then
                     RetVal = RetVal + "  PAR_0x0B"
                 End If
 
-                If ((REGVal And &H40) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.bitmask_BEMFCOIL_Y) <> 0) Then
                     RetVal = RetVal + "  BEMF_Y"
                 End If
 
-                If ((REGVal And &H20) <> 0) Then
+                If ((REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.bitmask_BEMFSIGN_NEG) <> 0) Then
                     RetVal = RetVal + "  BEMF_NegSign"
                 End If
 
@@ -1350,14 +1350,14 @@ Module APP__ACTIONS_NCV705x4
 
                 ' The gain comes from the stored copy of register 7, not from the chip. It is only
                 ' as current as the last register 7 read or write.
-                ReadGainSetting = ReadGainSetting And &H40
+                ReadGainSetting = ReadGainSetting And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_07__CTRL_BANK_BEMFSET_UVx_INT__TYPE.bitmask_BEMFGAIN
                 BemfGainTemp = 0.25
 
                 If (ReadGainSetting = 0) Then
                     BemfGainTemp = 0.5
                 End If
 
-                RegVal_Local = REGVal And &H1F
+                RegVal_Local = REGVal And APP__DEVICE_NCV705x4__CLASS.NCV705x4_SPI_REG_11__STATUS_BACK_ELECTROMOTIVE_FORCE__TYPE.fldmask_BEMF
 
                 ' Example: raw 10 with gain 0.5 gives 0.5 × 40 × 2.41 / 160 = 0.30125, shown
                 ' rounded to .301.
